@@ -129,7 +129,7 @@ Namespace BrameTraWsServiceReferenceLocal
         ''' keeps its old value because the assignment comes after the call. The returned
         ''' BRAMETRAResult holds the status, and an error status is not raised as an exception.
         ''' </summary>
-        Public Function DocumentoIns(ByVal Empresa As String, ByRef Doc As BRAMETRADocumentoComercial) As BRAMETRAResult Implements MeldeTix.BrameTraWsServiceReferenceLocal.INextApi.DocumentoIns
+        Public Function DocumentoIns(ByVal Empresa As String, ByRef Doc As BRAMETRADocumentoComercial) As BRAMETRAResult
             Dim inValue As MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoInsRequest = New MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoInsRequest()
             inValue.Empresa = Empresa
             inValue.Doc = Doc
@@ -153,7 +153,7 @@ Namespace BrameTraWsServiceReferenceLocal
         ''' Same pattern as DocumentoIns, with the lines passed as a single string. linhas is sent
         ''' as given, with no check here.
         ''' </summary>
-        Public Function DocumentoInsEx(ByVal Empresa As String, ByRef Doc As BRAMETRADocumentoComercial, ByVal linhas As String) As BRAMETRAResult Implements MeldeTix.BrameTraWsServiceReferenceLocal.INextApi.DocumentoInsEx
+        Public Function DocumentoInsEx(ByVal Empresa As String, ByRef Doc As BRAMETRADocumentoComercial, ByVal linhas As String) As BRAMETRAResult
             Dim inValue As MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoInsExRequest = New MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoInsExRequest()
             inValue.Empresa = Empresa
             inValue.Doc = Doc
@@ -176,7 +176,7 @@ Namespace BrameTraWsServiceReferenceLocal
         ''' Doc is replaced on return just as in DocumentoIns, so keep the returned object for
         ''' further updates.
         ''' </summary>
-        Public Function DocumentoUpd(ByVal Empresa As String, ByRef Doc As BRAMETRADocumentoComercial) As BRAMETRAResult Implements MeldeTix.BrameTraWsServiceReferenceLocal.INextApi.DocumentoUpd
+        Public Function DocumentoUpd(ByVal Empresa As String, ByRef Doc As BRAMETRADocumentoComercial) As BRAMETRAResult
             Dim inValue As MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoUpdRequest = New MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoUpdRequest()
             inValue.Empresa = Empresa
             inValue.Doc = Doc
@@ -217,7 +217,7 @@ Namespace BrameTraWsServiceReferenceLocal
         ''' Sends the whole document together with the new line and replaces Doc with the one
         ''' returned. No Empresa is sent.
         ''' </summary>
-        Public Function DocumentoAdicionarLinha(ByRef Doc As BRAMETRADocumentoComercial, ByVal ln As BRAMETRADocumentoComercialLin) As BRAMETRAResult Implements MeldeTix.BrameTraWsServiceReferenceLocal.INextApi.DocumentoAdicionarLinha
+        Public Function DocumentoAdicionarLinha(ByRef Doc As BRAMETRADocumentoComercial, ByVal ln As BRAMETRADocumentoComercialLin) As BRAMETRAResult
             Dim inValue As MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoAdicionarLinhaRequest = New MeldeTix.BrameTraWsServiceReferenceLocal.DocumentoAdicionarLinhaRequest()
             inValue.Doc = Doc
             inValue.ln = ln
