@@ -71,19 +71,8 @@ Public Class ServiceJobsTests
     <Fact>
     Public Sub DocumentoIns_SendsTheLines_AndTakesTheHeaderFromTheService()
 
-        Dim Doc As DocumentoComercial = Ws.DocumentoAlocar
-        Doc.Cab.Tipo = "FT"
-        For Each Artigo As String In {"A1", "A2"}
-            Dim Lin As DocumentoComercialLin = Ws.DocumentoAlocarLinha
-            Lin.Artigo = Artigo
-            Lin.Quantidade = 2
-            Lin.PrecoUnitario = 5
-            Ws.DocumentoAdicionarLinha(Doc, Lin)
-        Next
+        Dim Doc As DocumentoComercial = Inserir("INS", "P1", {"A1", 2, 5}, {"A2", 2, 5})
 
-        Dim Res As Result = Ws.DocumentoIns("INS", Doc)
-
-        Assert.Equal(Result.EnumResultType.success, Res.resType)
         Assert.Equal(Result.EnumResultType.success, Doc.resType)
         Assert.Equal(1, Doc.Cab.Numero)
         Assert.Equal(CShort(Date.Today.Year), Doc.Cab.Ano)
