@@ -20,7 +20,8 @@ Friend Class BL_DocComercial
 #Region " Metodos "
 
     ''' <summary>
-    ''' Points the AppDomain at a fixed config file, builds the client and sets ten-minute timeouts.
+    ''' Points the AppDomain at the config file NomePercurso names, builds the client and sets
+    ''' ten-minute timeouts.
     ''' A failure is both returned and shown in a message box, so the call blocks until the box is
     ''' closed.
     ''' </summary>
@@ -35,7 +36,7 @@ Friend Class BL_DocComercial
 
             ' This must come before the client is created, because the parameterless NextApiClient
             ' constructor reads its endpoint and binding from the configuration file.
-            System.AppDomain.CurrentDomain.SetData("APP_CONFIG_FILE", "C:\JALRARIO\NTVvia\Project1.exe.config")
+            System.AppDomain.CurrentDomain.SetData("APP_CONFIG_FILE", NomePercurso)
 
             oSrv = New NextApiClient
             ' TimeSpan(0, 10, 0) is 0 h 10 min 0 s. The binding is changed here, before any call
@@ -63,7 +64,7 @@ Friend Class BL_DocComercial
     ''' front, so a caller still gets empty objects on failure. If copying lines fails midway, the
     ''' lines already copied stay in Lns.
     ''' </summary>
-    Function DocumentoGet(ByVal Empresa As String, ByVal Tipo As String, ByVal Numero As Integer, ByVal Serie As Int16, ByVal Ano As Int16) As DocumentoComercial
+    Function DocumentoGet(ByVal Empresa As String, ByVal Tipo As String, ByVal Numero As Integer, ByVal Serie As String, ByVal Ano As Int16) As DocumentoComercial
 
         Dim Doc As DocumentoComercial = Nothing
         Dim Cab As New DocumentoComercialCab
@@ -82,8 +83,9 @@ Friend Class BL_DocComercial
             resCls.resType = Result.EnumResultType.success
             resCls.resMessage = ""
 
-            ' A Nothing reply throws on the next line and ends in the Catch as a read error.
-            Dim oDoc As BRAMETRADocumentoComercial = oSrv.DocumentoGet(Empresa, Tipo, Numero, Serie, Ano)
+            ' A Serie that is not a 16-bit number, or a Nothing reply, throws on the next line and
+            ' ends in the Catch as a read error.
+            Dim oDoc As BRAMETRADocumentoComercial = oSrv.DocumentoGet(Empresa, Tipo, Numero, CShort(Serie), Ano)
 
             ' Only type 0 (success in BRAMETRAResult) leaves resCls as success. A warning (2) is passed
             ' on like an error, and nothing is copied.

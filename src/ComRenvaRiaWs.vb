@@ -36,10 +36,7 @@ Public Class ComRenvaRiaWs
     Function DocumentoGet(ByVal Empresa As String, ByVal Tipo As String, ByVal Numero As Integer, ByVal Serie As String, _
                           ByVal Ano As Int16) As DocumentoComercial
 
-        ' CShort runs outside the Try in BL_DocComercial. A non-numeric Serie, or one outside
-        ' -32768..32767, raises an exception to the COM caller instead of returning an error in
-        ' resType.
-        Return mBl.DocumentoGet(Empresa, Tipo, Numero, CShort(Serie), Ano)
+        Return mBl.DocumentoGet(Empresa, Tipo, Numero, Serie, Ano)
 
     End Function
 

@@ -1,5 +1,6 @@
 ' The COM client's part, which no COM here can play: makes a ComRenvaRiaWs, runs ConfigSet, and
-' then one job by its first argument. The endpoint is read from Project1.exe.config.
+' then one job by its first argument. ConfigSet is given the path of Project1.exe.config, which
+' holds the endpoint.
 
 Imports MeldeTix
 
@@ -8,7 +9,7 @@ Module Program
     Function Main(ByVal args() As String) As Integer
 
         Dim Ws As New ComRenvaRiaWs
-        Dim Res As Result = Ws.ConfigSet("")
+        Dim Res As Result = Ws.ConfigSet(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
 
         If Res.resType <> Result.EnumResultType.success Then
             Console.WriteLine(Res.resMessage)

@@ -32,7 +32,7 @@ Public Class ServiceJobsTests
     Private Ws As New ComRenvaRiaWs
 
     Public Sub New(ByVal Fixture As NextApiHostFixture)
-        Assert.Equal(Result.EnumResultType.success, Ws.ConfigSet("").resType)
+        Assert.Equal(Result.EnumResultType.success, Ws.ConfigSet(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile).resType)
     End Sub
 
     ''' <summary>
@@ -61,7 +61,7 @@ Public Class ServiceJobsTests
     <Fact>
     Public Sub ConfigSet_Succeeds()
 
-        Dim Res As Result = New ComRenvaRiaWs().ConfigSet("")
+        Dim Res As Result = New ComRenvaRiaWs().ConfigSet(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
 
         Assert.Equal(Result.EnumResultType.success, Res.resType)
         Assert.Equal("", Res.resMessage)
