@@ -25,11 +25,7 @@ Public Class ComRenvaRiaWs
     ''' </summary>
     Function ConfigSet(ByVal NomePercurso As String) As Result
 
-        Dim Res As Result = Nothing
-
-        Res = mBl.ConfigSet(NomePercurso)
-
-        Return Res
+        Return mBl.ConfigSet(NomePercurso)
 
     End Function
 
@@ -57,21 +53,13 @@ Public Class ComRenvaRiaWs
     ''' </summary>
     Function DocumentoAdicionarLinha(ByRef doc As DocumentoComercial, ByVal lin As DocumentoComercialLin) As Result
 
-        Dim resCls As Result
-
-        resCls = mBl.DocumentoAdicionarLinha(doc, lin)
-
-        Return resCls
+        Return mBl.DocumentoAdicionarLinha(doc, lin)
 
     End Function
 
     Function DocumentoIns(ByVal Empresa As String, ByRef doc As DocumentoComercial) As Result
 
-        Dim resDoc As Result
-
-        resDoc = mBl.DocumentoIns(Empresa, doc)
-
-        Return resDoc
+        Return mBl.DocumentoIns(Empresa, doc)
 
     End Function
 
