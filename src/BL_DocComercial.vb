@@ -87,9 +87,9 @@ Friend Class BL_DocComercial
             ' ends in the Catch as a read error.
             Dim oDoc As BRAMETRADocumentoComercial = oSrv.DocumentoGet(Empresa, Tipo, Numero, CShort(Serie), Ano)
 
-            ' Only type 0 (success in BRAMETRAResult) leaves resCls as success. A warning (2) is passed
-            ' on like an error, and nothing is copied.
-            If Not oDoc.resType = 0 Then
+            ' Only success leaves resCls as success. A warning is passed on like an error, and
+            ' nothing is copied.
+            If Not oDoc.resType = BRAMETRAResult.EnumResultType.success Then
                 resCls.resType = oDoc.resType
                 resCls.resMessage = oDoc.resMessage
             End If

@@ -82,7 +82,7 @@ Namespace BrameTraWsServiceReferenceLocal
         
         ''' <summary>
         ''' Members go on the wire by name, so renaming one breaks the contract. BL_DocComercial
-        ''' tests resType against 0 directly, so success must keep the value 0.
+        ''' assigns resType to Result.EnumResultType by value, so the values must stay equal.
         ''' </summary>
         <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
          System.Runtime.Serialization.DataContractAttribute(Name:="BRAMETRAResult.EnumResultType", [Namespace]:="http://schemas.datacontract.org/2004/07/selteTia_RenvaRia_WS")>  _
